@@ -131,11 +131,11 @@ Public Class matriz
 
                     Case "split"
                         Dim mx As Integer = Form1.mach.getval(gcode.Split("|")(1))
-                        Dim my As Integer = Form1.mach.getval(gcode.Split("|")(2))
+                        Dim my_ As Integer = Form1.mach.getval(gcode.Split("|")(2))
                         Dim sx As Integer = Form1.mach.getval(gcode.Split("|")(3))
                         Dim sy As Integer = Form1.mach.getval(gcode.Split("|")(4))
                         Me.sprites(index).matrix_x = mx
-                        Me.sprites(index).matrix_y = my
+                        Me.sprites(index).matrix_y = my_
                         Me.sprites(index).matrix_sector.X = sx
                         Me.sprites(index).matrix_sector.Y = sy
                     Case "image"
@@ -278,7 +278,7 @@ Public Class matriz
         Catch ex As Exception
         End Try
         Try
-            For Each text In texts
+            For Each text As gtext In texts
                 Try
                     If text.visible Then RaiseEvent control_drawtext(text)
 
