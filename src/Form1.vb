@@ -274,7 +274,7 @@ Public Class Form1
     End Sub
 
     Private Sub LimpiarConsolaToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LimpiarConsolaToolStripMenuItem.Click
-        cons.Text = ""
+        cons.TextBox1.Text = ""
     End Sub
 
     Private Sub webf_webloaded(ByVal doc As String) Handles webf.webloaded

@@ -54,7 +54,6 @@ Partial Class Form5
         Me.ToolStrip1.Size = New System.Drawing.Size(640, 25)
         Me.ToolStrip1.TabIndex = 0
         Me.ToolStrip1.Text = "ToolStrip1"
-        Me.ToolStrip1.Visible = False
         '
         'ToolStripButton_close
         '

@@ -17,7 +17,7 @@ Public Class gtext
     Public text As String
     Public pos As Point
     Public visible As Boolean
-    Public fonte As Font
-    Public formt As StringFormat
-    Public brush As Brush
+    Public fonte As Font = New Font("Microsoft Sans Serif", 12)
+    Public formt As StringFormat = New StringFormat
+    Public brush As Brush = Brushes.LightGray
 End Class

@@ -47,7 +47,7 @@ Public Class graphicloop_controller
                 backloop = False
             Case "surface_res"
                 ' gcode is "widthxheight", so "640x480" gives 640 and 480.
-                Form5.setres(gcode.Split("x")(0), gcode.Split("x")(1))
+                Form1.surface.setres(gcode.Split("x")(0), gcode.Split("x")(1))
             Case Else
                 sprite1.sprite_interpret(obj, gcode)
         End Select

@@ -230,9 +230,9 @@ Public Class regcache
     End Sub
     Public Function load_reg(ByVal index) As reg
         Dim r As New reg
-        ' The returned reg shares this array with the cache entry, so setmem on it also changes
-        ' the cached copy.
-        r.memory = cache(index).memory
+        ' The returned reg gets its own copy of the array, so setmem on it leaves the cached copy
+        ' as it was saved.
+        r.memory = cache(index).memory.Clone
         r.mode = cache(index).mode
         r.pointer = cache(index).pointer
         Return r
