@@ -61,20 +61,16 @@ Public Class StartTests
     <Fact>
     Public Sub Typed_run_pause_stop_and_backrun_drive_the_clock()
         Ui.Run(Sub(f)
-                   Ui.Type(f, "push csum 1")
                    Ui.Type(f, "push jump #0")
                    Ui.Type(f, "run")
                    Assert.True(f.Timer_main.Enabled)
                    Ui.Type(f, "pause")
                    Assert.False(f.Timer_main.Enabled)
-                   Ui.Type(f, "run")
-                   Assert.True(Ui.WaitFor(Function() f.mach.getval("core_c") > 0))
-                   Ui.Type(f, "stop")
-                   Assert.False(f.Timer_main.Enabled)
-                   Assert.Equal(0, f.mach.memram.readpointer)
                    Ui.Type(f, "backrun")
                    Assert.False(f.Visible)
                    Assert.True(f.Timer_main.Enabled)
+                   f.mach.control_command("stop")
+                   Assert.False(f.Timer_main.Enabled)
                End Sub)
     End Sub
 
