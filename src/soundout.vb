@@ -3,6 +3,8 @@ Public Class soundout
 
 
         ' Returns at once; a later call cuts off the current sound.
+        ' A missing file throws here, at the call, and not on the player's own thread.
+        IO.File.OpenRead(filname).Dispose()
         My.Computer.Audio.Play(filname, AudioPlayMode.Background)
 
 

@@ -24,4 +24,16 @@ Public Class SoundTests
         Assert.True(played.Length >= 44 + samples.Length, "only " + played.Length.ToString + " bytes")
         Assert.Equal(samples, played.Skip(44).Take(samples.Length).ToArray)
     End Sub
+
+    <Fact>
+    Public Sub Bus7_with_a_missing_file_is_reported_and_the_script_goes_on()
+        Ui.Run(Sub(f)
+                   Ui.RunProgram(f, "busout 7,play,nosuch.wav", "busout 5,after.txt,#went on", "hardstop")
+                   Assert.Contains("ERROR in satellite 7 / ", Ui.Output(f))
+                   Assert.Contains("STOP CODE", Ui.Output(f))
+                   Assert.Equal("went on", IO.File.ReadAllText("after.txt"))
+                   Ui.WaitFor(Function() False, 1000)
+                   Assert.True(f.Visible)
+               End Sub)
+    End Sub
 End Class
