@@ -422,8 +422,8 @@ Public Class machina
                             ' strips that leading field and not the same text appearing later in
                             ' the data. data2 ends up as everything after the second comma:
                             ' "1,x,a,b" gives "a,b".
-                            BOSTR = "$$$%42%?$" + BOSTR
-                            Dim data2 As String = getval(BOSTR.Replace(BOSTR.Split(",")(0) + ",", "").ToString.Replace(BOSTR.Split(",")(1) + ",", ""))
+                            Dim marked As String = "$$$%42%?$" + BOSTR
+                            Dim data2 As String = getval(marked.Replace(marked.Split(",")(0) + ",", "").ToString.Replace(marked.Split(",")(1) + ",", ""))
                             RaiseEvent data_bus(busnum, data1, data2)
 
                         Catch ex As Exception
