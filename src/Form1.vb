@@ -120,10 +120,11 @@ Public Class Form1
                 mach.continuar()
             Case 11
                 control_out("-{tcp out: " + data1.Split(":")(0) + "}- data[" + data2 + "]")
-                mach.stop_for_input()
                 ' data1 must be "host:port". The port part goes through CInt. Every "/n" in data2
-                ' is turned into a real line break before sending.
+                ' is turned into a real line break before sending. A bad address throws before the
+                ' machine is held, so busout reports it and the program goes on.
                 Dim outtcp As String = cons.sock.SocketSendReceive(data1.Split(":")(0), CInt(data1.Split(":")(1)), data2.Replace("/n", vbNewLine))
+                mach.stop_for_input()
                 control_out("-{tcp out done}- [" + outtcp + "]")
                 mach.flags = {outtcp}
                 mach.continuar()

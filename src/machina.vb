@@ -276,7 +276,7 @@ Public Class machina
 
             If comm.Contains(" ") Then
                 Dim tmp() As String = comm.Split(" ".ToCharArray)
-                Dim data As String = comm.Substring(tmp(0).Length - 1)
+                Dim data As String = comm.Substring(tmp(0).Length + 1)
 
                 Select Case tmp(0)
                         '******************
@@ -374,14 +374,17 @@ Public Class machina
                         End Try
 
                     Case "parse0"
-                        reg0.parse(getval(comm.Substring(tmp(0).Length + 1)).ToString)
-                        dbg("parsing reg0 " + getval(comm.Substring(tmp(0).Length + 1)))
+                        Dim separator As String = getval(comm.Substring(tmp(0).Length + 1)).ToString
+                        reg0.parse(separator)
+                        dbg("parsing reg0 " + separator)
                     Case "parse1"
-                        reg1.parse(getval(comm.Substring(tmp(0).Length + 1)).ToString)
-                        dbg("parsing reg1 " + getval(comm.Replace(tmp(0) + " ", "")))
+                        Dim separator As String = getval(comm.Substring(tmp(0).Length + 1)).ToString
+                        reg1.parse(separator)
+                        dbg("parsing reg1 " + separator)
                     Case "parse2"
-                        reg2.parse(getval(comm.Substring(tmp(0).Length + 1)).ToString)
-                        dbg("parsing reg2 " + getval(comm.Substring(tmp(0).Length + 1)))
+                        Dim separator As String = getval(comm.Substring(tmp(0).Length + 1)).ToString
+                        reg2.parse(separator)
+                        dbg("parsing reg2 " + separator)
 
                     Case "join0"
                         Dim joined As String = ""
@@ -418,12 +421,9 @@ Public Class machina
                             ' ends in the Catch and is only logged.
                             Dim busnum As String = getval(BOSTR.Split(",")(0))
                             Dim data1 As String = getval(BOSTR.Split(",")(1))
-                            ' The marker is joined to the first field so that the Replace below
-                            ' strips that leading field and not the same text appearing later in
-                            ' the data. data2 ends up as everything after the second comma:
-                            ' "1,x,a,b" gives "a,b".
-                            Dim marked As String = "$$$%42%?$" + BOSTR
-                            Dim data2 As String = getval(marked.Replace(marked.Split(",")(0) + ",", "").ToString.Replace(marked.Split(",")(1) + ",", ""))
+                            ' data2 is everything after the second comma: "1,x,a,b" gives "a,b",
+                            ' and "1,x" gives "".
+                            Dim data2 As String = getval(String.Join(",", BOSTR.Split(",").Skip(2)))
                             RaiseEvent data_bus(busnum, data1, data2)
 
                         Catch ex As Exception
@@ -443,7 +443,7 @@ Public Class machina
                         Try
                             ' The name is taken as written and only the part after the first comma
                             ' is resolved. The whole argument was already run through getval once.
-                            mempar.save_pair(pair.Split(",")(0), getval(pair.Replace(pair.Split(",")(0) + ",", "")))
+                            mempar.save_pair(pair.Split(",")(0), getval(pair.Substring(pair.IndexOf(",") + 1)))
                         Catch ex As Exception
                             dbg("ERROR saving " + pair)
 
@@ -528,17 +528,18 @@ Public Class machina
                     Case "jif"
                         ' Only "", "false" and "0" count as false. Any other value jumps to the
                         ' line given in the second field.
-                        If getval(comm.Replace(tmp(0) + " ", "").Split(",")(0)) = "" Or getval(comm.Replace(tmp(0) + " ", "").Split(",")(0)) = "false" Or getval(comm.Replace(tmp(0) + " ", "").Split(",")(0)) = "0" Then
+                        Dim condition As String = getval(comm.Replace(tmp(0) + " ", "").Split(",")(0))
+                        If condition = "" Or condition = "false" Or condition = "0" Then
                             dbg("jump if false: ")
                         Else
                             nextpos = getval(comm.Replace(tmp(0) + " ", "").Split(",")(1))
-                            dbg("jump if true: " + getval(comm.Replace(tmp(0) + " ", "").Split(",")(1)).ToString)
+                            dbg("jump if true: " + nextpos.ToString)
 
                         End If
 
                     Case "call"
-                        Dim args() As String = comm.Replace(tmp(0) + " ", "").Split(",")
-                        Dim otherargs() As String = args
+                        Dim args() As String = comm.Substring(tmp(0).Length + 1).Split(",")
+                        Dim otherargs() As String = args.Clone
                         Dim count As Integer = 0
                         For Each arg As String In args
                             otherargs(count) = getval(arg)
@@ -566,7 +567,9 @@ Public Class machina
 
                     Case "return"
                         reg2.setmem(getval(comm.Substring(tmp(0).Length + 1)).ToString)
-                        nextpos = CInt(pilret.unpush) + 1
+                        ' With no call to return to, unpush gives "" and the next line runs.
+                        Dim back As String = pilret.unpush
+                        If back <> "" Then nextpos = CInt(back) + 1
                         dbg("return to " + nextpos.ToString)
 
                     Case "sleep"
@@ -654,7 +657,8 @@ Public Class machina
                     ' This form returns without touching reg2. "return value" puts the value in
                     ' reg2 first.
                     Case "return"
-                        nextpos = CInt(pilret.unpush()) + 1
+                        Dim back As String = pilret.unpush()
+                        If back <> "" Then nextpos = CInt(back) + 1
 
                     Case "foreach"
                         reg0.pointer = 0
@@ -686,8 +690,8 @@ Public Class machina
             Dim args() As String = comm.Split(" ".ToCharArray)
             Select Case args(0)
                 Case "push"
-                    control_loadprog(comm.Replace(args(0).ToString + " ", ""))
-                    RaiseEvent sessiondata(comm.Replace(args(0).ToString + " ", ""))
+                    control_loadprog(comm.Substring(args(0).Length + 1))
+                    RaiseEvent sessiondata(comm.Substring(args(0).Length + 1))
 
                 Case "load"
                     Try
@@ -702,14 +706,14 @@ Public Class machina
 
                 Case "set"
                     ' Unlike the script "set", the value is stored as written, without getval.
-                    mempar.save_pair(comm.Replace(args(0).ToString + " ", "").ToString.Split(",")(0), comm.Replace(args(0).ToString + " ", "").ToString.Replace(comm.Replace(args(0).ToString + " ", "").ToString.Split(",")(0).ToString + ",", ""))
+                    mempar.save_pair(comm.Substring(args(0).Length + 1).Split(",")(0), comm.Substring(args(0).Length + 1).Substring(comm.Substring(args(0).Length + 1).IndexOf(",") + 1))
                     dbg("guardado como " + comm.Replace(args(0).ToString, "").ToString.Split(",")(0))
 
                 Case "input"
                     ' Console input goes into reg2 and restarts the clock, which resumes a program
                     ' that raised waitforinput.
-                    reg2.setmem(comm.Replace(args(0) + " ".ToString, ""))
-                    dbg("TERM...> " + comm.Replace(args(0) + " ".ToString, ""))
+                    reg2.setmem(comm.Substring(args(0).Length + 1))
+                    dbg("TERM...> " + comm.Substring(args(0).Length + 1))
                     RaiseEvent startclock()
 
 
@@ -752,6 +756,7 @@ Public Class machina
                     dbg("edit memory")
                     RaiseEvent sessiondata("// -memedit-")
                     xform.ShowDialog()
+                    xform.Dispose()
                 Case "run"
                     RaiseEvent startclock()
                     RaiseEvent sessiondata("// -run-")

@@ -50,7 +50,9 @@ Public Class memoria
         Return cont / 10
     End Function
     Public Function read_mem_p() As String
-        ' Reading does not advance readpointer.
+        ' Reading does not advance readpointer. Outside memory, such as after the last slot of a
+        ' program that has no hardstop, it reads as an empty slot.
+        If readpointer < 0 Or readpointer > memory.GetUpperBound(0) Then Return ""
         Return memory.GetValue(readpointer)
     End Function
     Public Sub clear_all()
@@ -179,12 +181,13 @@ Public Class pila
         pointer = pointer + 1
     End Sub
     Public Function unpush() As String
-        ' Popping an empty stack rereads slot 0. Popped values stay in the array, so memlenght
-        ' still sees them.
+        ' Popping an empty stack gives "". Popped values stay in the array, so memlenght still
+        ' sees them.
         If pointer > 0 Then
             pointer = pointer - 1
+            Return memory(pointer).ToString
         End If
-        Return memory(pointer).ToString
+        Return ""
     End Function
     Public Function memlenght() As Integer
         'Creamos variables para el cálculo
@@ -396,11 +399,11 @@ Public Class corecounter
     End Sub
     Public Sub suma(ByVal inte As Integer)
         If loopmode = True Then
-            ' Only max is checked on the way up, and reaching max exactly is allowed. With max 10,
-            ' count 8, suma(5) ends at 3.
+            ' Only max is checked on the way up, and reaching max exactly is allowed. The count
+            ' wraps by the range max - min: with min 0, max 10, count 8, suma(5) ends at 3.
             If count + inte >= max + 0 Then
                 While count + inte > max
-                    count = count - max
+                    count = count - (max - min)
 
 
                 End While
@@ -412,12 +415,14 @@ Public Class corecounter
 
     End Sub
     Public Sub resta(ByVal inte As Integer)
-        ' min applies only here; count 2, resta(5) with range 0 to 10 ends at 7.
+        ' Below min the count wraps by the range max - min; count 2, resta(5) with range 0 to 10
+        ' ends at 7.
         If loopmode And count - inte < min Then
             While count - inte < min
 
-                count = max - (inte - count)
+                count = count + (max - min)
             End While
+            count = count - inte
         Else
             count = count - inte
         End If

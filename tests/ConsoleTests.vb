@@ -21,20 +21,23 @@ Public Class ConsoleTests
                    f.mach.control_command("run")
                    Assert.True(Ui.WaitFor(Function() f.TextBox_control.Text.Contains("wait for input>")))
                    Assert.False(f.Timer_main.Enabled)
-                   f.cons.TextBox2.Text = "typed line"
+                   f.cons.TextBox2.Text = "typed input line"
                    Dim keydown = GetType(meldarix.Form_consola).GetMethod("TextBox2_KeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                    keydown.Invoke(f.cons, {f.cons.TextBox2, New KeyEventArgs(Keys.Enter)})
                    Assert.Equal("", f.cons.TextBox2.Text)
                    Assert.True(Ui.WaitFor(Function() Not f.Timer_main.Enabled AndAlso Ui.Output(f).Contains("STOP CODE")))
-                   Assert.Contains("> typed line", Ui.Output(f))
+                   Assert.Contains("> typed input line", Ui.Output(f))
                End Sub)
     End Sub
 
     <Fact>
     Public Sub Bus5_and_bus6_round_trip_a_file_and_a_missing_file_only_logs()
         Ui.Run(Sub(f)
-                   Ui.RunProgram(f, "busout 5,out.txt,some text, with comma", "busout 6,out.txt", "debug f!0", "busout 6,missing.txt", "debug f!0", "hardstop")
+                   Ui.RunProgram(f, "busout 5,again.txt,again.txt,again", "busout 5,empty.txt",
+                                 "busout 5,out.txt,some text, with comma", "busout 6,out.txt", "debug f!0", "busout 6,missing.txt", "debug f!0", "hardstop")
                    Assert.Equal("some text, with comma", IO.File.ReadAllText("out.txt"))
+                   Assert.Equal("again.txt,again", IO.File.ReadAllText("again.txt"))
+                   Assert.Equal("", IO.File.ReadAllText("empty.txt"))
                    Assert.Contains("> some text, with comma" + vbNewLine + "> ERROR in satellite", Ui.Output(f))
                    Assert.Contains("some text, with comma" + vbNewLine + "::--   STOP CODE", Ui.Output(f))
                End Sub)
@@ -69,6 +72,10 @@ Public Class ConsoleTests
                    f.mach.control_command("clear")
                    Ui.RunProgram(f, "busout 11,127.0.0.1:" + port.ToString + ",ping", "debug f!0", "hardstop")
                    Assert.Contains("> error de conexion", Ui.Output(f))
+                   f.mach.control_command("clear")
+                   Ui.RunProgram(f, "busout 11,127.0.0.1,ping", "debug #went on", "hardstop")
+                   Assert.Contains("> ERROR in satellite 11 / ", Ui.Output(f))
+                   Assert.Contains("> went on", Ui.Output(f))
                End Sub)
         server.Join()
     End Sub

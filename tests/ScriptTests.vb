@@ -55,8 +55,33 @@ Public Class ScriptTests
     <Fact>
     Public Sub Counter_wraps_up_and_down_in_loop_mode()
         Ui.Run(Sub(f)
-                   Assert.Equal({"3", "7"}, Debug(f, "maxc 10", "loopc 1", "setc 8", "csum 5", "debug core_c",
-                                                  "setc 2", "csub 5", "debug core_c", "hardstop"))
+                   Assert.Equal({"3", "7", "7", "8", "8"}, Debug(f, "maxc 10", "loopc 1", "setc 8", "csum 5", "debug core_c",
+                                                  "setc 2", "csub 5", "debug core_c", "setc 2", "csub 25", "debug core_c",
+                                                  "minc 5", "setc 8", "csum 5", "debug core_c", "setc 6", "csub 3", "debug core_c", "hardstop"))
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Arguments_and_call_names_are_resolved_once()
+        Ui.Run(Sub(f)
+                   Dim out() As String = Debug(f,
+                       "setc 5", "jif core_c+,@a", "@a", "debug core_c", "set0 #x6y", "parse0 core_c+", "debug core_c",
+                       "set twice,#x", "call #twice,#call me", "hardstop", "proc twice", "debug f!1", "return")
+                   Assert.Equal({"jump if true: 2", "6", "parsing reg0 6", "7", "begin proc twice", "call me"}, out)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Indented_lines_stray_returns_and_jumps_past_memory_keep_the_program_up()
+        Ui.Run(Sub(f)
+                   Assert.Equal({"one", "begin proc p", "back"},
+                                Debug(f, " debug #indented", "return", "debug #one", "call p", "debug #back", "hardstop", "proc p", "return"))
+                   f.mach.control_command("clear")
+                   f.mach.control_command("push jump #70000")
+                   f.mach.control_command("run")
+                   Ui.WaitFor(Function() False, 500)
+                   Assert.True(f.Timer_main.Enabled)
+                   f.mach.control_command("stop")
                End Sub)
     End Sub
 

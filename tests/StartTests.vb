@@ -22,9 +22,9 @@ Public Class StartTests
     Public Sub Typed_push_load_set_and_dumps()
         Ui.Run(Sub(f)
                    IO.File.WriteAllText("prog.hax", "debug #two" + vbCrLf + "//" + vbCrLf + "hardstop")
-                   Ui.Type(f, "push debug #one")
+                   Ui.Type(f, "push debug #push one")
                    Ui.Type(f, "load prog.hax")
-                   Ui.Type(f, "set name,a,b")
+                   Ui.Type(f, "set name,a,name,b")
                    Ui.Type(f, "mem")
                    Ui.Type(f, "par")
                    Ui.Type(f, "core")
@@ -32,8 +32,8 @@ Public Class StartTests
                    Ui.Type(f, "help")
                    Ui.Type(f, "load missing.hax")
                    Dim t As String = f.TextBox_control.Text
-                   Assert.Contains("> [MEM] [debug #one] [debug #two] [hardstop]", t)
-                   Assert.Contains("> [PAIR] [name=a,b]", t)
+                   Assert.Contains("> [MEM] [debug #push one] [debug #two] [hardstop]", t)
+                   Assert.Contains("> [PAIR] [name=a,name,b]", t)
                    Assert.Contains("> debug info - reg0:: ", t)
                    Assert.Contains("> debug info - c:: count: 0 min[0] max[32000] loopmode[False]", t)
                    Assert.Contains("> :ayuda:", t)
@@ -42,7 +42,7 @@ Public Class StartTests
                    Assert.Contains("// load prog.hax", IO.File.ReadAllText("session_log.txt"))
                    Ui.Type(f, "run")
                    Assert.True(Ui.WaitFor(Function() Not f.Timer_main.Enabled))
-                   Assert.Contains("> one" + vbNewLine + "> two" + vbNewLine + "::--   STOP CODE   --::", Ui.Output(f))
+                   Assert.Contains("> push one" + vbNewLine + "> two" + vbNewLine + "::--   STOP CODE   --::", Ui.Output(f))
                End Sub)
     End Sub
 
