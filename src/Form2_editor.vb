@@ -38,6 +38,7 @@ Public Class Form2_editor
         If MsgBox("¿descartas los cambios?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             filename = "nuevo.txt"
             TextBox1.Text = ""
+            ToolStripTextBox1.Text = filename
         End If
     End Sub
 End Class

@@ -138,6 +138,8 @@ Public Class Form5
                 gbuffer.RotateTransform(-(rct.rot))
                 gbuffer.TranslateTransform(-cx, -cy)
             End If
+            pen.Dispose()
+            bru.Dispose()
         End If
 
     End Sub

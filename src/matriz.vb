@@ -139,7 +139,7 @@ Public Class matriz
                         Me.sprites(index).matrix_sector.X = sx
                         Me.sprites(index).matrix_sector.Y = sy
                     Case "image"
-                        Me.sprites(index).setimage(Form1.mach.getval(gcode).Split("|")(1))
+                        Me.sprites(index).setimage(Form1.mach.getval(gcode.Split("|")(1)))
                     Case "visible"
                         Me.sprites(index).visible = Form1.mach.getval(gcode.Split("|")(1))
                     Case "rotation"
@@ -239,8 +239,8 @@ Public Class matriz
         Me.sprites(index).rot = 0
         ' An unscaled sprite takes its size from the image file's pixel dimensions, which is also
         ' what click detection uses.
-        Me.sprites(index).scalex = System.Drawing.Image.FromFile(image).Size.Width
-        Me.sprites(index).scaley = System.Drawing.Image.FromFile(image).Size.Height
+        Me.sprites(index).scalex = Me.sprites(index).image.Size.Width
+        Me.sprites(index).scaley = Me.sprites(index).image.Size.Height
         Me.sprites(index).scaled = False
         Me.sprites(index).visible = visiblea
     End Sub
@@ -254,8 +254,8 @@ Public Class matriz
     End Function
     Public Sub updatematrix()
         Try
-            ' Events are raised for rects first, then sprites, then texts. A handler that paints
-            ' in call order therefore draws text on top.
+            ' Events are raised for rects first, then sprites, then texts, and last the one for the
+            ' whole matrix. A handler that paints in call order therefore draws text on top.
             For Each rect In rects
                 ' The per-item Try lets one failing handler or Nothing slot be skipped without
                 ' stopping the rest.
@@ -286,9 +286,8 @@ Public Class matriz
                 End Try
 
             Next
-
-        Catch ex As Exception
             RaiseEvent control_drawmatrix()
+        Catch ex As Exception
         End Try
 
     End Sub

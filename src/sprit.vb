@@ -31,6 +31,7 @@ Public Class sprit
                                   New Size(New Point(image.Size.Width / matrix_x, image.Size.Height / matrix_y)))
 
         gra.DrawImage(image, srcRect, sx, sy, srcRect.Size.Width, srcRect.Size.Height, GraphicsUnit.Pixel)
+        gra.Dispose()
         Return res
 
 
@@ -50,7 +51,10 @@ Public Class sprit
         image.RotateFlip(System.Drawing.RotateFlipType.RotateNoneFlipY)
     End Sub
     Sub setimage(ByVal filea As String)
+        ' The image it replaces is let go only once the new one has loaded.
+        Dim old As Image = image
         image = Bitmap.FromFile(filea)
+        If old IsNot Nothing Then old.Dispose()
     End Sub
     Sub rotate(ByVal rotmod As Integer)
 

@@ -36,9 +36,11 @@ Public Class SurfaceTests
                    f.surface.gcontrol.gstep()
                    Assert.Equal(Color.Red.ToArgb, buf.GetPixel(200, 200).ToArgb)
                    f.mach.control_command("clear")
-                   Ui.RunProgram(f, "busout 8,backloop_on,x", "hardstop")
+                   Sprite("red.png", Color.Red)
+                   Ui.RunProgram(f, "busout 8,backloop_on,x", "set pic,#red.png", "busout 8,spr0,image|pic", "hardstop")
                    f.surface.gcontrol.gstep()
                    Assert.Equal(Color.Navy.ToArgb, buf.GetPixel(200, 200).ToArgb)
+                   Assert.Equal(Color.Red.ToArgb, buf.GetPixel(450, 300).ToArgb)
                End Sub)
     End Sub
 
