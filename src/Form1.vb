@@ -111,7 +111,7 @@ Public Class Form1
                 surface.gcontrol.interpret(data1, data2)
             Case 9
             Case 10
-                Dim out As String = cons.winshell(data1.ToString)
+                Dim out As String = cons.winshell(data1)
                 ' The machine is held first, then the result is placed in flags, and only then is
                 ' it resumed. The program reads the reply from flags.
                 mach.stop_for_input()
@@ -133,8 +133,8 @@ Public Class Form1
                 ' On success the machine is resumed later in webf_webloaded. Only a failure here
                 ' resumes it at once, with an empty result.
                 Try
-                    control_out("-{WEB}- " + data1.ToString)
-                    webf.loadweb(data1.ToString)
+                    control_out("-{WEB}- " + data1)
+                    webf.loadweb(data1)
                 Catch ex As Exception
                     mach.flags = {""}
                     mach.continuar()

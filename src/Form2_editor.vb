@@ -27,7 +27,7 @@ Public Class Form2_editor
     Private Sub SaveFileDialog1_FileOk(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles SaveFileDialog1.FileOk
         Try
             ' False overwrites an existing file instead of appending to it.
-            My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, TextBox1.Text.ToString, False)
+            My.Computer.FileSystem.WriteAllText(SaveFileDialog1.FileName, TextBox1.Text, False)
         MsgBox("guardado con exito")
         Catch ex As Exception
             MsgBox("error al guardar")

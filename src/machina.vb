@@ -79,7 +79,7 @@ Public Class machina
 
     ''envia el mensaje de debug'
     Public Sub dbg(ByVal datadbg As String)
-        RaiseEvent debugdata(datadbg.ToString)
+        RaiseEvent debugdata(datadbg)
 
     End Sub
 
@@ -176,7 +176,7 @@ Public Class machina
                 ' This read consumes the key in the same way. surface_key_is_updated checks
                 ' without clearing, which lets a program poll without losing the key.
                 Case "surface_key"
-                    out = Form1.surface.keypres.ToString
+                    out = Form1.surface.keypres
                     Form1.surface.keypres = ""
                 Case "surface_key_is_updated"
                     Try
@@ -334,11 +334,11 @@ Public Class machina
                         End Try
 
                     Case "mode0"
-                        reg0.mode = getval(comm.Replace(tmp(0) + " ", "")).ToString
+                        reg0.mode = getval(comm.Replace(tmp(0) + " ", ""))
                     Case "mode1"
-                        reg1.mode = getval(comm.Replace(tmp(0) + " ", "")).ToString
+                        reg1.mode = getval(comm.Replace(tmp(0) + " ", ""))
                     Case "mode2"
-                        reg2.mode = getval(comm.Replace(tmp(0) + " ", "")).ToString
+                        reg2.mode = getval(comm.Replace(tmp(0) + " ", ""))
 
                     Case "cachesave0"
                         cach.save_reg(getval(comm.Substring(tmp(0).Length + 1)), reg0)
@@ -374,15 +374,15 @@ Public Class machina
                         End Try
 
                     Case "parse0"
-                        Dim separator As String = getval(comm.Substring(tmp(0).Length + 1)).ToString
+                        Dim separator As String = getval(comm.Substring(tmp(0).Length + 1))
                         reg0.parse(separator)
                         dbg("parsing reg0 " + separator)
                     Case "parse1"
-                        Dim separator As String = getval(comm.Substring(tmp(0).Length + 1)).ToString
+                        Dim separator As String = getval(comm.Substring(tmp(0).Length + 1))
                         reg1.parse(separator)
                         dbg("parsing reg1 " + separator)
                     Case "parse2"
-                        Dim separator As String = getval(comm.Substring(tmp(0).Length + 1)).ToString
+                        Dim separator As String = getval(comm.Substring(tmp(0).Length + 1))
                         reg2.parse(separator)
                         dbg("parsing reg2 " + separator)
 
@@ -390,21 +390,21 @@ Public Class machina
                         Dim joined As String = ""
                         ' The parts are joined with the given separator, then the register is
                         ' cleared and refilled with that one string.
-                        joined = reg0.getjoined(getval(comm.Substring(tmp(0).Length + 1)).ToString)
+                        joined = reg0.getjoined(getval(comm.Substring(tmp(0).Length + 1)))
                         reg0.clear()
                         reg0.setmem(joined)
                         dbg("joined reg0 " + reg0.getmem)
 
                     Case "join1"
                         Dim joined As String = ""
-                        joined = reg1.getjoined(getval(comm.Substring(tmp(0).Length + 1)).ToString)
+                        joined = reg1.getjoined(getval(comm.Substring(tmp(0).Length + 1)))
                         reg1.clear()
                         reg1.setmem(joined)
                         dbg("joined reg1 " + reg1.getmem)
 
                     Case "join2"
                         Dim joined As String = ""
-                        joined = reg2.getjoined(getval(comm.Substring(tmp(0).Length + 1)).ToString)
+                        joined = reg2.getjoined(getval(comm.Substring(tmp(0).Length + 1)))
                         reg2.clear()
                         reg2.setmem(joined)
                         dbg("joined reg2 " + reg2.getmem)
@@ -415,7 +415,7 @@ Public Class machina
                     Case "busout"
                         Dim BOSTR As String = ""
                         Try
-                            BOSTR = getval(comm.Substring(tmp(0).Length + 1)).ToString
+                            BOSTR = getval(comm.Substring(tmp(0).Length + 1))
                             ' The argument needs at least "bus,data1". A missing data1, or a bus
                             ' number that does not convert to Integer when the event is raised,
                             ' ends in the Catch and is only logged.
@@ -439,7 +439,7 @@ Public Class machina
                         ''  PAREJA VARIABLE/DATO
                         '******************
                     Case "set"
-                        Dim pair As String = getval(comm.Substring(tmp(0).Length + 1)).ToString
+                        Dim pair As String = getval(comm.Substring(tmp(0).Length + 1))
                         Try
                             ' The name is taken as written and only the part after the first comma
                             ' is resolved. The whole argument was already run through getval once.
@@ -450,7 +450,7 @@ Public Class machina
                         End Try
 
                     Case "get"
-                        reg2.setmem(mempar.load_pair(getval(comm.Substring(tmp(0).Length + 1))).ToString)
+                        reg2.setmem(mempar.load_pair(getval(comm.Substring(tmp(0).Length + 1))))
 
                     Case "unset"
                         Dim index As Integer = 0
@@ -470,19 +470,19 @@ Public Class machina
                         ''  Control de comportamientos
                         '******************
                     Case "debug"
-                        dbg(getval(comm.Substring(tmp(0).Length + 1)).ToString)
+                        dbg(getval(comm.Substring(tmp(0).Length + 1)))
 
                     Case "jump"
                         Try
                             nextpos = getval(comm.Substring(tmp(0).Length + 1))
                         Catch ex As Exception
-                            dbg("error en jump " + getval(comm.Substring(tmp(0).Length + 1)).ToString)
+                            dbg("error en jump " + getval(comm.Substring(tmp(0).Length + 1)))
                         End Try
 
                     Case "jif_match"
                         If reg0.getmem = reg1.getmem Then
                             nextpos = getval(comm.Substring(tmp(0).Length + 1))
-                            dbg("jump if true: " + comm.Replace(tmp(0) + " ", "").ToString)
+                            dbg("jump if true: " + comm.Replace(tmp(0) + " ", ""))
                         Else
                             dbg("jump if false: ")
                         End If
@@ -493,7 +493,7 @@ Public Class machina
                             Try
                                 If CInt(reg0.getmem) > CInt(reg1.getmem) Then
                                     nextpos = getval(comm.Substring(tmp(0).Length + 1))
-                                    dbg("jump if true: " + comm.Replace(tmp(0) + " ", "").ToString)
+                                    dbg("jump if true: " + comm.Replace(tmp(0) + " ", ""))
                                 Else
                                     dbg("jump if false: ")
                                 End If
@@ -511,7 +511,7 @@ Public Class machina
                             Try
                                 If CInt(reg0.getmem) < CInt(reg1.getmem) Then
                                     nextpos = getval(comm.Substring(tmp(0).Length + 1))
-                                    dbg("jump if true: " + comm.Replace(tmp(0) + " ", "").ToString)
+                                    dbg("jump if true: " + comm.Replace(tmp(0) + " ", ""))
                                 Else
                                     dbg("jump if false: ")
                                 End If
@@ -549,7 +549,7 @@ Public Class machina
                         ' Procedures are found by an exact line "proc name". Landing there does
                         ' nothing because "proc" matches no case, so execution goes on from the
                         ' line below it.
-                        If Array.IndexOf(memram.memory, "proc " + getval(args(0)).ToString) >= 0 Then
+                        If Array.IndexOf(memram.memory, "proc " + getval(args(0))) >= 0 Then
                             ' flags now holds the evaluated arguments, so "f!1" reads the first
                             ' argument after the procedure name. flags is not kept on pilret, so
                             ' after a nested call returns, the caller sees the inner call's
@@ -559,14 +559,14 @@ Public Class machina
                             ' is only advanced after interpret returns. return adds 1, so a call
                             ' at index 10 resumes at 11.
                             pilret.push(memram.readpointer.ToString)
-                            nextpos = Array.IndexOf(memram.memory, "proc " + getval(args(0)).ToString)
-                            dbg("begin proc " + getval(args(0)).ToString)
+                            nextpos = Array.IndexOf(memram.memory, "proc " + getval(args(0)))
+                            dbg("begin proc " + getval(args(0)))
                         Else
-                            dbg("no se encuentra el procedimiento " + getval(args(0)).ToString)
+                            dbg("no se encuentra el procedimiento " + getval(args(0)))
                         End If
 
                     Case "return"
-                        reg2.setmem(getval(comm.Substring(tmp(0).Length + 1)).ToString)
+                        reg2.setmem(getval(comm.Substring(tmp(0).Length + 1)))
                         ' With no call to return to, unpush gives "" and the next line runs.
                         Dim back As String = pilret.unpush
                         If back <> "" Then nextpos = CInt(back) + 1
@@ -633,7 +633,7 @@ Public Class machina
                         If reg0.mode = "str" Or reg1.mode = "str" Then
                             ' Register contents pass through getval again, so a register holding a
                             ' pair name or a core_ keyword is replaced by that value.
-                            reg2.setmem((getval(reg0.getmem) + getval(reg1.getmem)).ToString)
+                            reg2.setmem(getval(reg0.getmem) + getval(reg1.getmem))
                         Else
                             reg2.setmem((CInt(getval(reg0.getmem)) + CInt(getval(reg1.getmem)).ToString))
 
@@ -695,19 +695,19 @@ Public Class machina
 
                 Case "load"
                     Try
-                        control_loadprog(My.Computer.FileSystem.ReadAllText(comm.Replace(args(0) + " ".ToString, "")))
-                        dbg("loading file:: " + comm.Replace(args(0).ToString, ""))
-                        RaiseEvent sessiondata("// load " + comm.Replace(args(0).ToString + " ", ""))
+                        control_loadprog(My.Computer.FileSystem.ReadAllText(comm.Replace(args(0) + " ", "")))
+                        dbg("loading file:: " + comm.Replace(args(0), ""))
+                        RaiseEvent sessiondata("// load " + comm.Replace(args(0) + " ", ""))
                     Catch ex As Exception
-                        dbg("ERROR loading file:: " + comm.Replace(args(0).ToString, ""))
-                        RaiseEvent sessiondata("// error loading " + comm.Replace(args(0).ToString + " ", "") + " !")
+                        dbg("ERROR loading file:: " + comm.Replace(args(0), ""))
+                        RaiseEvent sessiondata("// error loading " + comm.Replace(args(0) + " ", "") + " !")
 
                     End Try
 
                 Case "set"
                     ' Unlike the script "set", the value is stored as written, without getval.
                     mempar.save_pair(comm.Substring(args(0).Length + 1).Split(",")(0), comm.Substring(args(0).Length + 1).Substring(comm.Substring(args(0).Length + 1).IndexOf(",") + 1))
-                    dbg("guardado como " + comm.Replace(args(0).ToString, "").ToString.Split(",")(0))
+                    dbg("guardado como " + comm.Replace(args(0), "").Split(",")(0))
 
                 Case "input"
                     ' Console input goes into reg2 and restarts the clock, which resumes a program
@@ -737,9 +737,9 @@ Public Class machina
                     dbg("core            muestra el contenido de los registros del núcleo")
 
                 Case "core"
-                    dbg("debug info - reg0:: " + reg0.getmem.ToString)
-                    dbg("debug info - reg1:: " + reg1.getmem.ToString)
-                    dbg("debug info - reg2:: " + reg2.getmem.ToString)
+                    dbg("debug info - reg0:: " + reg0.getmem)
+                    dbg("debug info - reg1:: " + reg1.getmem)
+                    dbg("debug info - reg2:: " + reg2.getmem)
 
                 Case "par"
                     dbg(mempar.get_all_string)

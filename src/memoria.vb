@@ -100,7 +100,7 @@ Public Class parmem
     Public Sub save_pair(ByVal name As String, ByVal datae As String)
         ' An existing name keeps its slot and only its value is replaced.
         If names.Contains(name) = True Then
-            memory(Array.IndexOf(names, name)) = datae.ToString
+            memory(Array.IndexOf(names, name)) = datae
         Else
             Dim x As Boolean = True
             Dim i As Integer = 0
@@ -108,8 +108,8 @@ Public Class parmem
                 ' VB string comparison treats "" as Nothing, so an empty-string slot also counts
                 ' as free.
                 If names(i) = Nothing Then
-                    names(i) = name.ToString
-                    memory(i) = datae.ToString
+                    names(i) = name
+                    memory(i) = datae
                     x = False
                 End If
                 ' With every slot taken the loop stops after index 128000 and the pair is not
@@ -126,7 +126,7 @@ Public Class parmem
         ' An unknown name gives "".
         Dim temp As String = ""
         If names.Contains(name) = True Then
-            temp = memory(Array.IndexOf(names, name)).ToString
+            temp = memory(Array.IndexOf(names, name))
         End If
         Return temp
     End Function
@@ -177,7 +177,7 @@ Public Class pila
     Public memory(256000) As String
     Public pointer As Integer = 0
     Public Sub push(ByVal datae As String)
-        memory(pointer) = datae.ToString
+        memory(pointer) = datae
         pointer = pointer + 1
     End Sub
     Public Function unpush() As String
@@ -185,7 +185,7 @@ Public Class pila
         ' sees them.
         If pointer > 0 Then
             pointer = pointer - 1
-            Return memory(pointer).ToString
+            Return memory(pointer)
         End If
         Return ""
     End Function
@@ -316,7 +316,7 @@ Public Class reg 'registro
         For Each tempz In tempt
             pointer = x
             If tempz <> "" Then
-                setmem(tempz.ToString)
+                setmem(tempz)
 
             Else
                 setmem("")
