@@ -291,46 +291,46 @@ Public Class machina
                     Case "set0"
                         ' Everything after the first space is the argument, spaces included, so
                         ' "set0 a b" stores getval("a b").
-                        reg0.setmem(getval(comm.Substring(tmp(0).Length + 1)))
+                        reg0.setmem(getval(data))
                     Case "set1"
-                        reg1.setmem(getval(comm.Substring(tmp(0).Length + 1)))
+                        reg1.setmem(getval(data))
                     Case "set2"
-                        reg2.setmem(getval(comm.Substring(tmp(0).Length + 1)))
+                        reg2.setmem(getval(data))
                         '           CONTADOR'
                     Case "setc"
-                        c0.count = getval(comm.Substring(tmp(0).Length + 1))
+                        c0.count = getval(data)
                     Case "minc"
-                        c0.min = getval(comm.Substring(tmp(0).Length + 1))
+                        c0.min = getval(data)
                     Case "maxc"
-                        c0.max = getval(comm.Substring(tmp(0).Length + 1))
+                        c0.max = getval(data)
                     Case "loopc"
-                        If CInt(getval(comm.Substring(tmp(0).Length + 1))) = 1 Then
+                        If CInt(getval(data)) = 1 Then
                             c0.loopmodeon(True)
                         Else
                             c0.loopmodeon(False)
                         End If
                     Case "csum"
-                        c0.suma(getval(comm.Substring(tmp(0).Length + 1)))
+                        c0.suma(getval(data))
                     Case "csub"
-                        c0.resta(getval(comm.Substring(tmp(0).Length + 1)))
+                        c0.resta(getval(data))
                         '           REGISTROS'
                     Case "p0"
                         Try
-                            reg0.pointer = getval(comm.Substring(tmp(0).Length + 1))
+                            reg0.pointer = getval(data)
                         Catch ex As Exception
-                            dbg("ERROR " + getval(comm.Substring(tmp(0).Length + 1)))
+                            dbg("ERROR " + getval(data))
                         End Try
                     Case "p1"
                         Try
-                            reg1.pointer = getval(comm.Substring(tmp(0).Length + 1))
+                            reg1.pointer = getval(data)
                         Catch ex As Exception
-                            dbg("ERROR " + getval(comm.Substring(tmp(0).Length + 1)))
+                            dbg("ERROR " + getval(data))
                         End Try
                     Case "p2"
                         Try
-                            reg2.pointer = getval(comm.Substring(tmp(0).Length + 1))
+                            reg2.pointer = getval(data)
                         Catch ex As Exception
-                            dbg("ERROR " + getval(comm.Substring(tmp(0).Length + 1)))
+                            dbg("ERROR " + getval(data))
                         End Try
 
                     Case "mode0"
@@ -341,24 +341,24 @@ Public Class machina
                         reg2.mode = getval(comm.Replace(tmp(0) + " ", ""))
 
                     Case "cachesave0"
-                        cach.save_reg(getval(comm.Substring(tmp(0).Length + 1)), reg0)
+                        cach.save_reg(getval(data), reg0)
                     Case "cachesave1"
-                        cach.save_reg(getval(comm.Substring(tmp(0).Length + 1)), reg1)
+                        cach.save_reg(getval(data), reg1)
                     Case "cachesave2"
-                        cach.save_reg(getval(comm.Substring(tmp(0).Length + 1)), reg2)
+                        cach.save_reg(getval(data), reg2)
                     Case "cacheload0"
 
                         Try
                             ' On a failed read the register keeps its old contents, because the
                             ' assignment never happens.
-                            reg0 = cach.load_reg(CInt(getval(comm.Substring(tmp(0).Length + 1))))
+                            reg0 = cach.load_reg(CInt(getval(data)))
                             dbg("leyendo cache")
                         Catch ex As Exception
                             dbg("fallo al leer la caché de registros")
                         End Try
                     Case "cacheload1"
                         Try
-                            reg1 = cach.load_reg(CInt(getval(comm.Substring(tmp(0).Length + 1))))
+                            reg1 = cach.load_reg(CInt(getval(data)))
                             dbg("leyendo cache")
 
                         Catch ex As Exception
@@ -366,7 +366,7 @@ Public Class machina
                         End Try
                     Case "cacheload2"
                         Try
-                            reg2 = cach.load_reg(CInt(getval(comm.Substring(tmp(0).Length + 1))))
+                            reg2 = cach.load_reg(CInt(getval(data)))
                             dbg("leyendo cache")
 
                         Catch ex As Exception
@@ -374,15 +374,15 @@ Public Class machina
                         End Try
 
                     Case "parse0"
-                        Dim separator As String = getval(comm.Substring(tmp(0).Length + 1))
+                        Dim separator As String = getval(data)
                         reg0.parse(separator)
                         dbg("parsing reg0 " + separator)
                     Case "parse1"
-                        Dim separator As String = getval(comm.Substring(tmp(0).Length + 1))
+                        Dim separator As String = getval(data)
                         reg1.parse(separator)
                         dbg("parsing reg1 " + separator)
                     Case "parse2"
-                        Dim separator As String = getval(comm.Substring(tmp(0).Length + 1))
+                        Dim separator As String = getval(data)
                         reg2.parse(separator)
                         dbg("parsing reg2 " + separator)
 
@@ -390,21 +390,21 @@ Public Class machina
                         Dim joined As String = ""
                         ' The parts are joined with the given separator, then the register is
                         ' cleared and refilled with that one string.
-                        joined = reg0.getjoined(getval(comm.Substring(tmp(0).Length + 1)))
+                        joined = reg0.getjoined(getval(data))
                         reg0.clear()
                         reg0.setmem(joined)
                         dbg("joined reg0 " + reg0.getmem)
 
                     Case "join1"
                         Dim joined As String = ""
-                        joined = reg1.getjoined(getval(comm.Substring(tmp(0).Length + 1)))
+                        joined = reg1.getjoined(getval(data))
                         reg1.clear()
                         reg1.setmem(joined)
                         dbg("joined reg1 " + reg1.getmem)
 
                     Case "join2"
                         Dim joined As String = ""
-                        joined = reg2.getjoined(getval(comm.Substring(tmp(0).Length + 1)))
+                        joined = reg2.getjoined(getval(data))
                         reg2.clear()
                         reg2.setmem(joined)
                         dbg("joined reg2 " + reg2.getmem)
@@ -415,7 +415,7 @@ Public Class machina
                     Case "busout"
                         Dim BOSTR As String = ""
                         Try
-                            BOSTR = getval(comm.Substring(tmp(0).Length + 1))
+                            BOSTR = getval(data)
                             ' The argument needs at least "bus,data1". A missing data1, or a bus
                             ' number that does not convert to Integer when the event is raised,
                             ' ends in the Catch and is only logged.
@@ -439,7 +439,7 @@ Public Class machina
                         ''  PAREJA VARIABLE/DATO
                         '******************
                     Case "set"
-                        Dim pair As String = getval(comm.Substring(tmp(0).Length + 1))
+                        Dim pair As String = getval(data)
                         Try
                             ' The name is taken as written and only the part after the first comma
                             ' is resolved. The whole argument was already run through getval once.
@@ -450,19 +450,19 @@ Public Class machina
                         End Try
 
                     Case "get"
-                        reg2.setmem(mempar.load_pair(getval(comm.Substring(tmp(0).Length + 1))))
+                        reg2.setmem(mempar.load_pair(getval(data)))
 
                     Case "unset"
                         Dim index As Integer = 0
                         Try
-                            index = Array.IndexOf(mempar.names, getval(comm.Substring(tmp(0).Length + 1)))
+                            index = Array.IndexOf(mempar.names, getval(data))
                             ' The slot is blanked rather than removed, so other pairs keep their
                             ' indexes. An unknown name gives index -1, which throws and is only
                             ' logged.
                             mempar.names(index) = ""
                             mempar.memory(index) = ""
                         Catch ex As Exception
-                            dbg("ERROR unset " + getval(comm.Substring(tmp(0).Length + 1)))
+                            dbg("ERROR unset " + getval(data))
 
                         End Try
 
@@ -470,18 +470,18 @@ Public Class machina
                         ''  Control de comportamientos
                         '******************
                     Case "debug"
-                        dbg(getval(comm.Substring(tmp(0).Length + 1)))
+                        dbg(getval(data))
 
                     Case "jump"
                         Try
-                            nextpos = getval(comm.Substring(tmp(0).Length + 1))
+                            nextpos = getval(data)
                         Catch ex As Exception
-                            dbg("error en jump " + getval(comm.Substring(tmp(0).Length + 1)))
+                            dbg("error en jump " + getval(data))
                         End Try
 
                     Case "jif_match"
                         If reg0.getmem = reg1.getmem Then
-                            nextpos = getval(comm.Substring(tmp(0).Length + 1))
+                            nextpos = getval(data)
                             dbg("jump if true: " + comm.Replace(tmp(0) + " ", ""))
                         Else
                             dbg("jump if false: ")
@@ -492,7 +492,7 @@ Public Class machina
                         If (reg0.mode = "int" Or reg0.mode = "flo") And (reg1.mode = "int" Or reg1.mode = "flo") Then
                             Try
                                 If CInt(reg0.getmem) > CInt(reg1.getmem) Then
-                                    nextpos = getval(comm.Substring(tmp(0).Length + 1))
+                                    nextpos = getval(data)
                                     dbg("jump if true: " + comm.Replace(tmp(0) + " ", ""))
                                 Else
                                     dbg("jump if false: ")
@@ -510,7 +510,7 @@ Public Class machina
                         If (reg0.mode = "int" Or reg0.mode = "flo") And (reg1.mode = "int" Or reg1.mode = "flo") Then
                             Try
                                 If CInt(reg0.getmem) < CInt(reg1.getmem) Then
-                                    nextpos = getval(comm.Substring(tmp(0).Length + 1))
+                                    nextpos = getval(data)
                                     dbg("jump if true: " + comm.Replace(tmp(0) + " ", ""))
                                 Else
                                     dbg("jump if false: ")
@@ -538,7 +538,7 @@ Public Class machina
                         End If
 
                     Case "call"
-                        Dim args() As String = comm.Substring(tmp(0).Length + 1).Split(",")
+                        Dim args() As String = data.Split(",")
                         Dim otherargs() As String = args.Clone
                         Dim count As Integer = 0
                         For Each arg As String In args
@@ -566,7 +566,7 @@ Public Class machina
                         End If
 
                     Case "return"
-                        reg2.setmem(getval(comm.Substring(tmp(0).Length + 1)))
+                        reg2.setmem(getval(data))
                         ' With no call to return to, unpush gives "" and the next line runs.
                         Dim back As String = pilret.unpush
                         If back <> "" Then nextpos = CInt(back) + 1
@@ -576,7 +576,7 @@ Public Class machina
                         ' The argument is scaled by over_max, so with over_max 200, "sleep 3"
                         ' idles for 600 steps. That is three frames when each frame runs over_max
                         ' steps.
-                        slp = CInt(getval(comm.Substring(tmp(0).Length + 1))) * over_max
+                        slp = CInt(getval(data)) * over_max
 
                 End Select
             Else
