@@ -6,9 +6,9 @@ Public Class dado
         ' rounds it; Aleatorio(0, 6) with Rnd 0.5 gives 3.
         Aleatorio = CLng((Minimo - Maximo) * Rnd() + Maximo)
     End Function
-    Public Function a(ByVal caras As Integer) As Long
+    Public Function tirar(ByVal caras As Integer) As Long
         ' The result can be any whole number from 0 to caras inclusive.
-        a = Aleatorio(0, caras)
+        tirar = Aleatorio(0, caras)
     End Function
 End Class
 Public Class memoria
@@ -145,7 +145,6 @@ Public Class parmem
     End Function
     Public Function used_num() As Integer
         'Creamos variables para el cálculo
-        Dim x As Integer = 0
         Dim cont As Integer = 0
         Dim temp As String
         'Ciclo para contar las localidades de memoria usado
@@ -155,7 +154,6 @@ Public Class parmem
                 cont = cont + 1
             End If
 
-            x = x + 1
         Next
 
         used_num = cont
@@ -306,17 +304,17 @@ Public Class reg 'registro
     End Function
     Public Sub parse(ByVal ch As String)
         Dim x As Integer
-        Dim tempt(32000) As String
-        Dim temp As String = getmem()
-        Dim tempz As String
+        Dim pieces() As String
+        Dim text As String = getmem()
+        Dim piece As String
         ' The current slot's text is split on ch and the pieces go to slots 0, 1, 2 and on;
         ' "a,b,c" with "," fills three slots. Slots past the last piece keep their old text.
-        tempt = temp.Split(ch)
+        pieces = text.Split(ch)
         x = 0
-        For Each tempz In tempt
+        For Each piece In pieces
             pointer = x
-            If tempz <> "" Then
-                setmem(tempz)
+            If piece <> "" Then
+                setmem(piece)
 
             Else
                 setmem("")
@@ -349,11 +347,11 @@ Public Class reg 'registro
         Dim cont As Integer = 0
         ' Joins all non-empty slots and writes one character per slot from the end back to slot 0;
         ' "ab","c" becomes "a","b","c" with pointer left at 0.
-        Dim joind As String = getjoined("")
-        cont = CInt(joind.ToArray.Length)
+        Dim joined As String = getjoined("")
+        cont = joined.Length
         While cont > 0
             pointer = cont - 1
-            setmem(joind.Chars(pointer).ToString)
+            setmem(joined.Chars(pointer).ToString)
             cont = cont - 1
         End While
 
