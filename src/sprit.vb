@@ -17,10 +17,8 @@ Public Class sprit
     Public Function getportion()
 
         Dim res As New Bitmap(image.Size.Width, image.Size.Height)
-        Dim result As New Bitmap(matrix_x, matrix_y)
 
-        Dim gra As Graphics
-        gra = gra.FromImage(res)
+        Dim gra As Graphics = Graphics.FromImage(res)
 
         Dim srcRect As Rectangle
         ' Cell offset is sheet size over cell count times the cell index. For example, width 256,
