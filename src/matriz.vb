@@ -21,23 +21,23 @@ Public Class matriz
     Public Function detect_gobj_clicked(ByVal xclick As Integer, ByVal yclick As Integer)
         Dim resp As String = ""
         Dim i As Integer = 0
-        Dim x11 As Integer = 0
-        Dim x12 As Integer = 0
-        Dim y11 As Integer = 0
-        Dim y12 As Integer = 0
+        Dim left As Integer = 0
+        Dim right As Integer = 0
+        Dim top As Integer = 0
+        Dim bottom As Integer = 0
         For Each obj In Me.rects
             Try
                 ' point1 is the centre and point2 the full width and height. For centre (100,50)
                 ' and size (40,20), the box runs from x 80 to 120 and y 40 to 60, with the edges
                 ' excluded.
-                x11 = obj.point1.X - obj.point2.X / 2
-                y11 = obj.point1.Y - obj.point2.Y / 2
-                x12 = obj.point1.X + obj.point2.X / 2
-                y12 = obj.point1.Y + obj.point2.Y / 2
-                If xclick > x11 And xclick < x12 Then
+                left = obj.point1.X - obj.point2.X / 2
+                top = obj.point1.Y - obj.point2.Y / 2
+                right = obj.point1.X + obj.point2.X / 2
+                bottom = obj.point1.Y + obj.point2.Y / 2
+                If xclick > left And xclick < right Then
                     ' No loop exits early, so a later hit overwrites an earlier one and the
                     ' highest matching index wins.
-                    If yclick > y11 And yclick < y12 Then resp = "rect" + i.ToString
+                    If yclick > top And yclick < bottom Then resp = "rect" + i.ToString
                 End If
             Catch ex As Exception
 
@@ -50,12 +50,12 @@ Public Class matriz
         For Each spr In Me.sprites
             Try
 
-                x11 = spr.point.X - spr.scalex / 2
-                y11 = spr.point.Y - spr.scaley / 2
-                x12 = spr.point.X + spr.scalex / 2
-                y12 = spr.point.Y + spr.scaley / 2
-                If xclick > x11 And xclick < x12 Then
-                    If yclick > y11 And yclick < y12 Then resp = "spr" + i.ToString
+                left = spr.point.X - spr.scalex / 2
+                top = spr.point.Y - spr.scaley / 2
+                right = spr.point.X + spr.scalex / 2
+                bottom = spr.point.Y + spr.scaley / 2
+                If xclick > left And xclick < right Then
+                    If yclick > top And yclick < bottom Then resp = "spr" + i.ToString
                 End If
             Catch ex As Exception
 
@@ -117,7 +117,7 @@ Public Class matriz
                         Dim xa As String = Form1.mach.getval(gcode.Split("|")(1))
                         Dim ya As String = Form1.mach.getval(gcode.Split("|")(2))
                         Dim img As String = Form1.mach.getval(gcode.Split("|")(3))
-                        Dim visible As String = CBool(Form1.mach.getval(gcode.Split("|")(4)))
+                        Dim visible As Boolean = CBool(Form1.mach.getval(gcode.Split("|")(4)))
                         Me.set_sprite(index, img, xa, ya, visible)
                     Case "setsized"
                         Dim xa As String = Form1.mach.getval(gcode.Split("|")(1))
@@ -125,7 +125,7 @@ Public Class matriz
                         Dim img As String = Form1.mach.getval(gcode.Split("|")(3))
                         Dim scalex As Integer = Form1.mach.getval(gcode.Split("|")(4))
                         Dim scaley As Integer = Form1.mach.getval(gcode.Split("|")(5))
-                        Dim visible As String = CBool(Form1.mach.getval(gcode.Split("|")(6)))
+                        Dim visible As Boolean = CBool(Form1.mach.getval(gcode.Split("|")(6)))
 
                         Me.set_sprite_scaled(index, img, xa, ya, scalex, scaley, visible)
 
@@ -183,7 +183,7 @@ Public Class matriz
                         Dim sx As String = Form1.mach.getval(gcode.Split("|")(3))
                         Dim sy As String = Form1.mach.getval(gcode.Split("|")(4))
                         Dim img As String = Form1.mach.getval(gcode.Split("|")(5))
-                        Dim visible As String = CBool(Form1.mach.getval(gcode.Split("|")(6)))
+                        Dim visible As Boolean = CBool(Form1.mach.getval(gcode.Split("|")(6)))
                         Me.set_rect(index, xa, ya, sx, sy, img, visible, 0)
                     Case "fill"
                         Me.rects(index).filled = Form1.mach.getval(gcode.Split("|")(1))
