@@ -77,13 +77,13 @@ Public Class Form5
         ' 640*(640/1280)=320. The result is rounded back to Integer.
         mouse_x = mouse_x * (640 / Panel1.Size.Width)
         mouse_Y = mouse_Y * (480 / Panel1.Size.Height)
-        clicked_object = gcontrol.sprite1.detect_gobj_clicked(mouse_x, mouse_Y)
+        clicked_object = gcontrol.matrix.detect_gobj_clicked(mouse_x, mouse_Y)
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         gcontrol.gstep()
     End Sub
-    Public Sub drawsrpit(ByVal spr As sprit)
+    Public Sub drawsprit(ByVal spr As sprit)
         If spr.visible Then
             ' Moves the origin to the sprite's point and rotates around it. The steps below undo
             ' each transform in reverse order so gbuffer is back at its starting transform for the
@@ -168,7 +168,7 @@ Public Class Form5
 
     Private Sub gcontrol_draw_sprite(ByVal spr As sprit) Handles gcontrol.draw_sprite
         If Me.Visible Then
-            drawsrpit(spr)
+            drawsprit(spr)
         End If
 
     End Sub

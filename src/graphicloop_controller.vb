@@ -4,7 +4,7 @@ Public Class graphicloop_controller
     Event draw_rect(ByVal rct As grect)
     Event draw_matrix()
     Event control_setbutton(ByVal inx As Integer, ByVal name As String, ByVal visible As Boolean)
-    Public WithEvents sprite1 As New matriz
+    Public WithEvents matrix As New matriz
     Event drawbuffer()
     Event startgraphics()
     Event clear(ByVal color As Color)
@@ -18,7 +18,7 @@ Public Class graphicloop_controller
         If backloop Then
             RaiseEvent clear(backcolor)
         End If
-        sprite1.updatematrix()
+        matrix.updatematrix()
         RaiseEvent drawbuffer()
     End Sub
 
@@ -49,26 +49,26 @@ Public Class graphicloop_controller
                 ' gcode is "widthxheight", so "640x480" gives 640 and 480.
                 Form1.surface.setres(gcode.Split("x")(0), gcode.Split("x")(1))
             Case Else
-                sprite1.sprite_interpret(obj, gcode)
+                matrix.sprite_interpret(obj, gcode)
         End Select
 
 
     End Sub
 
 
-    Private Sub sprite1_control_drawmatrix() Handles sprite1.control_drawmatrix
+    Private Sub matrix_control_drawmatrix() Handles matrix.control_drawmatrix
         RaiseEvent draw_matrix()
     End Sub
 
-    Private Sub sprite1_control_drawrect(ByVal rect As grect) Handles sprite1.control_drawrect
+    Private Sub matrix_control_drawrect(ByVal rect As grect) Handles matrix.control_drawrect
         RaiseEvent draw_rect(rect)
     End Sub
 
-    Private Sub sprite1_control_drawsprit(spr As sprit) Handles sprite1.control_drawsprit
+    Private Sub matrix_control_drawsprit(spr As sprit) Handles matrix.control_drawsprit
         RaiseEvent draw_sprite(spr)
     End Sub
 
-    Private Sub sprite1_control_drawtext(ByVal txt As gtext) Handles sprite1.control_drawtext
+    Private Sub matrix_control_drawtext(ByVal txt As gtext) Handles matrix.control_drawtext
         RaiseEvent draw_text(txt)
     End Sub
 
